@@ -15,5 +15,6 @@ Public Enum TipoValor
     Hora
 End Enum
 Public Interface ICriterio
+    Property Campo() As String
     ReadOnly Property NombreClaseCriterio() As String
 End Interface

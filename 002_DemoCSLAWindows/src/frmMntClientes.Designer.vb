@@ -248,6 +248,7 @@ Partial Class frmMntClientes
         Me.ClientSize = New System.Drawing.Size(536, 526)
         Me.Controls.Add(Me.KryptonPanel1)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
+        Me.InfoListDataGridView = Me.ClientesInfoListKryptonDataGridView
         Me.Name = "frmMntClientes"
         Me.ObjetoBindingSourceEditable = Me.ClientesBindingSource
         Me.Text = "Mantenimiento de Clientes"

@@ -109,7 +109,7 @@ Public Class frmMntClientes
     ''' <summary>
     ''' Loads the full editable record for the selected row and binds it to the edit controls.
     ''' </summary>
-    Private Sub ClientesInfoListDataGridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub ClientesInfoListDataGridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ClientesInfoListKryptonDataGridView.CellDoubleClick
 
         CargaDatosActuales()
 

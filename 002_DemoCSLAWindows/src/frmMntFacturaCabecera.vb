@@ -71,8 +71,8 @@ Public Class frmMntFacturaCabecera
         If Me.InfoListDataGridView.CurrentRow IsNot Nothing Then
             Me.CargaDatosActuales()
             Dim lDetalle As New FacturaDetalle
-            lDetalle.Producto = Me.Clave
-            ' Finding the line relies on FacturaDetalle equality matching on Producto alone. With
+            lDetalle.IdProducto = Me.Clave
+            ' Finding the line relies on FacturaDetalle equality matching on IdProducto alone. With
             ' no match, pos is -1 and no dialog opens.
             Dim pos As Integer = m_FacturaCabecera.FacturaDetalles.IndexOf(lDetalle)
             If pos > -1 Then
@@ -88,8 +88,8 @@ Public Class frmMntFacturaCabecera
         If Me.InfoListDataGridView.CurrentRow IsNot Nothing Then
             Me.CargaDatosActuales()
             Dim lDetalle As New FacturaDetalle
-            lDetalle.Producto = Me.Clave
-            ' Same Producto-only match as in btnEdit_Click. With no match, nothing is removed.
+            lDetalle.IdProducto = Me.Clave
+            ' Same IdProducto-only match as in btnEdit_Click. With no match, nothing is removed.
             m_FacturaCabecera.FacturaDetalles.Remove(lDetalle)
         End If
     End Sub

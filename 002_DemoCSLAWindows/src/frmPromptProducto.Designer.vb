@@ -166,6 +166,7 @@ Partial Class frmPromptProducto
         'frmPromptProducto
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.CampoDescripcion = 1
         Me.ClientSize = New System.Drawing.Size(490, 498)
         Me.CriterioBusqueda = "Codigo"
         Me.InfoListDataGridView = Me.ProductoInfoListKryptonDataGridView

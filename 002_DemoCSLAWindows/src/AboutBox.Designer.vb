@@ -1,0 +1,102 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class AboutBox
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LabelProductName = New System.Windows.Forms.Label
+        Me.LabelVersion = New System.Windows.Forms.Label
+        Me.LabelCopyright = New System.Windows.Forms.Label
+        Me.TextBoxDescription = New System.Windows.Forms.TextBox
+        Me.OKButton = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'LabelProductName
+        '
+        Me.LabelProductName.Location = New System.Drawing.Point(12, 12)
+        Me.LabelProductName.Name = "LabelProductName"
+        Me.LabelProductName.Size = New System.Drawing.Size(370, 17)
+        Me.LabelProductName.TabIndex = 0
+        Me.LabelProductName.Text = "Nombre del producto"
+        '
+        'LabelVersion
+        '
+        Me.LabelVersion.Location = New System.Drawing.Point(12, 36)
+        Me.LabelVersion.Name = "LabelVersion"
+        Me.LabelVersion.Size = New System.Drawing.Size(370, 17)
+        Me.LabelVersion.TabIndex = 1
+        Me.LabelVersion.Text = "Versión"
+        '
+        'LabelCopyright
+        '
+        Me.LabelCopyright.Location = New System.Drawing.Point(12, 60)
+        Me.LabelCopyright.Name = "LabelCopyright"
+        Me.LabelCopyright.Size = New System.Drawing.Size(370, 17)
+        Me.LabelCopyright.TabIndex = 2
+        Me.LabelCopyright.Text = "Copyright"
+        '
+        'TextBoxDescription
+        '
+        Me.TextBoxDescription.Location = New System.Drawing.Point(12, 84)
+        Me.TextBoxDescription.Multiline = True
+        Me.TextBoxDescription.Name = "TextBoxDescription"
+        Me.TextBoxDescription.ReadOnly = True
+        Me.TextBoxDescription.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.TextBoxDescription.Size = New System.Drawing.Size(370, 110)
+        Me.TextBoxDescription.TabIndex = 3
+        Me.TextBoxDescription.TabStop = False
+        '
+        'OKButton
+        '
+        Me.OKButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.OKButton.Location = New System.Drawing.Point(307, 204)
+        Me.OKButton.Name = "OKButton"
+        Me.OKButton.Size = New System.Drawing.Size(75, 23)
+        Me.OKButton.TabIndex = 0
+        Me.OKButton.Text = "&Aceptar"
+        '
+        'AboutBox
+        '
+        Me.AcceptButton = Me.OKButton
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.OKButton
+        Me.ClientSize = New System.Drawing.Size(394, 239)
+        Me.Controls.Add(Me.LabelProductName)
+        Me.Controls.Add(Me.LabelVersion)
+        Me.Controls.Add(Me.LabelCopyright)
+        Me.Controls.Add(Me.TextBoxDescription)
+        Me.Controls.Add(Me.OKButton)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "AboutBox"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Acerca de"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelProductName As System.Windows.Forms.Label
+    Friend WithEvents LabelVersion As System.Windows.Forms.Label
+    Friend WithEvents LabelCopyright As System.Windows.Forms.Label
+    Friend WithEvents TextBoxDescription As System.Windows.Forms.TextBox
+    Friend WithEvents OKButton As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,268 @@
+' Stand-in for the Krypton toolkit (ComponentFactory.Krypton.Toolkit), which no registry serves: each
+' Krypton control is its Windows Forms twin with the members that the program's designers set.
+' Nothing is drawn in Krypton's styles.
+Imports System.ComponentModel
+
+Public Class KryptonForm : Inherits Form
+End Class
+
+Public Class KryptonPanel : Inherits Panel
+    Implements ISupportInitialize
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+    End Sub
+End Class
+
+Public Class KryptonTextBox : Inherits TextBox
+End Class
+
+Public Class KryptonNumericUpDown : Inherits NumericUpDown
+End Class
+
+''' <summary>Text, extra text and image of a Krypton control; Text and Image show on the control.</summary>
+Public Class ContentValues
+    Private m_Control As Control
+    Private m_Image As Image
+    Private m_ExtraText As String = String.Empty
+
+    Public ReadOnly Property ImageStates As New ImageStates
+
+    Friend Sub New(ByVal control As Control)
+        m_Control = control
+    End Sub
+
+    Public Property Text() As String
+        Get
+            Return m_Control.Text
+        End Get
+        Set(ByVal value As String)
+            m_Control.Text = value
+        End Set
+    End Property
+
+    Public Property ExtraText() As String
+        Get
+            Return m_ExtraText
+        End Get
+        Set(ByVal value As String)
+            m_ExtraText = value
+        End Set
+    End Property
+
+    Public Property Image() As Image
+        Get
+            Return m_Image
+        End Get
+        Set(ByVal value As Image)
+            m_Image = value
+            If TypeOf m_Control Is ButtonBase Then CType(m_Control, ButtonBase).Image = value
+        End Set
+    End Property
+End Class
+
+Public Class ImageStates
+    Public Property ImageCheckedNormal As Image
+    Public Property ImageCheckedPressed As Image
+    Public Property ImageCheckedTracking As Image
+End Class
+
+Public Class KryptonButton : Inherits Button
+    Private m_Values As ContentValues
+
+    Public Sub New()
+        m_Values = New ContentValues(Me)
+    End Sub
+
+    Public ReadOnly Property Values() As ContentValues
+        Get
+            Return m_Values
+        End Get
+    End Property
+End Class
+
+Public Class KryptonRadioButton : Inherits RadioButton
+    Private m_Values As ContentValues
+
+    Public Sub New()
+        m_Values = New ContentValues(Me)
+    End Sub
+
+    Public ReadOnly Property Values() As ContentValues
+        Get
+            Return m_Values
+        End Get
+    End Property
+End Class
+
+Public Class KryptonLabel : Inherits Label
+    Private m_Values As ContentValues
+
+    Public Sub New()
+        m_Values = New ContentValues(Me)
+    End Sub
+
+    Public ReadOnly Property Values() As ContentValues
+        Get
+            Return m_Values
+        End Get
+    End Property
+End Class
+
+Public Class KryptonDataGridView : Inherits DataGridView
+    Public ReadOnly Property GridStyles As New DataGridViewStyles
+    Public ReadOnly Property StateCommon As New PaletteGridState
+End Class
+
+Public Class DataGridViewStyles
+    Public Property Style As DataGridViewStyle
+    Public Property StyleBackground As PaletteBackStyle
+    Public Property StyleColumn As GridStyle
+    Public Property StyleDataCells As GridStyle
+    Public Property StyleRow As GridStyle
+End Class
+
+''' <summary>Panel1 and Panel2 are Krypton panels filling the split container's own panels.</summary>
+Public Class KryptonSplitContainer : Inherits SplitContainer
+    Private m_Panel1 As New KryptonPanel
+    Private m_Panel2 As New KryptonPanel
+
+    Public Sub New()
+        m_Panel1.Dock = DockStyle.Fill
+        m_Panel2.Dock = DockStyle.Fill
+        MyBase.Panel1.Controls.Add(m_Panel1)
+        MyBase.Panel2.Controls.Add(m_Panel2)
+    End Sub
+
+    Public Shadows ReadOnly Property Panel1() As KryptonPanel
+        Get
+            Return m_Panel1
+        End Get
+    End Property
+
+    Public Shadows ReadOnly Property Panel2() As KryptonPanel
+        Get
+            Return m_Panel2
+        End Get
+    End Property
+End Class
+
+''' <summary>A heading of a header group: the heading on the left, the description on the right.</summary>
+Public Class HeaderValues
+    Private m_Titulo As New Label
+    Private m_Descripcion As New Label
+    Private m_Image As Image
+
+    Friend ReadOnly Barra As New Panel
+
+    Friend Sub New(ByVal dock As DockStyle)
+        Barra.Dock = dock
+        Barra.Height = 22
+        m_Titulo.Dock = DockStyle.Left
+        m_Titulo.AutoSize = True
+        m_Titulo.Font = New Font(Control.DefaultFont, FontStyle.Bold)
+        m_Titulo.TextAlign = ContentAlignment.MiddleLeft
+        m_Descripcion.Dock = DockStyle.Right
+        m_Descripcion.AutoSize = True
+        m_Descripcion.TextAlign = ContentAlignment.MiddleRight
+        Barra.Controls.Add(m_Titulo)
+        Barra.Controls.Add(m_Descripcion)
+    End Sub
+
+    Public Property Heading() As String
+        Get
+            Return m_Titulo.Text
+        End Get
+        Set(ByVal value As String)
+            m_Titulo.Text = value
+        End Set
+    End Property
+
+    Public Property Description() As String
+        Get
+            Return m_Descripcion.Text
+        End Get
+        Set(ByVal value As String)
+            m_Descripcion.Text = value
+        End Set
+    End Property
+
+    Public Property Image() As Image
+        Get
+            Return m_Image
+        End Get
+        Set(ByVal value As Image)
+            m_Image = value
+        End Set
+    End Property
+End Class
+
+Public Class KryptonHeaderGroup : Inherits Control
+    Implements ISupportInitialize
+
+    Private m_Panel As New KryptonPanel
+    Private m_Primario As New HeaderValues(DockStyle.Top)
+    Private m_Secundario As New HeaderValues(DockStyle.Bottom)
+
+    Public Sub New()
+        m_Panel.Dock = DockStyle.Fill
+        Controls.Add(m_Panel)
+        Controls.Add(m_Primario.Barra)
+        Controls.Add(m_Secundario.Barra)
+        m_Secundario.Heading = "Description"
+    End Sub
+
+    Public ReadOnly Property Panel() As KryptonPanel
+        Get
+            Return m_Panel
+        End Get
+    End Property
+
+    Public ReadOnly Property ValuesPrimary() As HeaderValues
+        Get
+            Return m_Primario
+        End Get
+    End Property
+
+    Public ReadOnly Property ValuesSecondary() As HeaderValues
+        Get
+            Return m_Secundario
+        End Get
+    End Property
+
+    Public Property HeaderVisibleSecondary() As Boolean
+        Get
+            Return m_Secundario.Barra.Visible
+        End Get
+        Set(ByVal value As Boolean)
+            m_Secundario.Barra.Visible = value
+        End Set
+    End Property
+
+    Public Property HeaderStylePrimary As HeaderStyle
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+    End Sub
+End Class
+
+Public Enum DataGridViewStyle
+    List
+    Sheet
+    Custom1
+End Enum
+
+Public Enum GridStyle
+    List
+    Sheet
+    Custom1
+End Enum
+
+Public Enum HeaderStyle
+    Primary
+    Secondary
+End Enum
