@@ -47,7 +47,9 @@ Namespace Editables
 
 #Region " Factory Methods "
         Friend Shared Function NewFacturaDetalles(ByVal parent As FacturaCabecera) As FacturaDetalles
-            Return New FacturaDetalles
+            Dim col As New FacturaDetalles
+            col.SetParent(parent)
+            Return col
         End Function
 
         Friend Shared Function GetFacturaDetalles(ByVal dr As SafeDataReader) As FacturaDetalles

@@ -160,7 +160,7 @@ Public Class FacturaDetalleInfoList
                                 .Append("@Valor ")
                                 cm.CommandText = .ToString
                                 ' The trailing % makes this a prefix match: "Ca" becomes "Ca%".
-                                cm.Parameters.Add(BDC.SetParameter("@Valor ", crit.Valor & "%"))
+                                cm.Parameters.Add(BDC.SetParameter("@Valor", crit.Valor & "%"))
                             Else
                                 cm.CommandText = .ToString
                             End If
