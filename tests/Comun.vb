@@ -26,12 +26,27 @@ Public Module Comun
         End Using
     End Function
 
-    ''' <summary>Sets the Repositorio setting of the running configuration.</summary>
-    Public Sub FijaRepositorio(ByVal valor As String)
-        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
-        config.AppSettings.Settings("Repositorio").Value = valor
-        config.Save(ConfigurationSaveMode.Modified)
-        ConfigurationManager.RefreshSection("appSettings")
-    End Sub
+    ''' <summary>
+    ''' Runs the code in a new application domain whose configuration has the given Repositorio,
+    ''' as in a program started with that setting.
+    ''' </summary>
+    Public Function ConRepositorio(Of T)(ByVal valor As String, ByVal codigo As Func(Of T)) As T
+        Dim ruta As String = IO.Path.Combine(IO.Path.GetTempPath, "democsla-" & valor & ".config")
+        Dim config As String = IO.File.ReadAllText(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
+        IO.File.WriteAllText(ruta, config.Replace("key=""Repositorio"" value=""MySQL""", "key=""Repositorio"" value=""" & valor & """"))
+        Dim dominio As AppDomain = AppDomain.CreateDomain(valor, Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory, .ConfigurationFile = ruta})
+        Try
+            Dim tipo As Type = GetType(Ejecutor(Of T))
+            Return CType(dominio.CreateInstanceAndUnwrap(tipo.Assembly.FullName, tipo.FullName), Ejecutor(Of T)).Ejecuta(codigo)
+        Finally
+            AppDomain.Unload(dominio)
+        End Try
+    End Function
+
+    Public Class Ejecutor(Of T) : Inherits MarshalByRefObject
+        Public Function Ejecuta(ByVal codigo As Func(Of T)) As T
+            Return codigo()
+        End Function
+    End Class
 
 End Module

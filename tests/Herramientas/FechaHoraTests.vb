@@ -11,4 +11,14 @@ Public Class FechaHoraTests
         Assert.Equal("13:30:00", FechaHora.FormatoDate(133000, TipoValor.Hora))
     End Sub
 
+    <Fact>
+    Public Sub TimeStamp_EsLaHoraUtcActual()
+        Dim sello As String = FechaHora.DevuelveTimeStamp(True)
+        Assert.Matches("^\d{8} \d{6}$", sello)
+        Assert.Matches("^\d{8} \d{6}\.\d{1,3}$", FechaHora.DevuelveTimeStamp)
+        Assert.Equal(Date.UtcNow.ToString("yyyyMMdd"), sello.Substring(0, 8))
+        Assert.Equal(sello.Substring(0, 8), FechaHora.FormatoDate(TipoValor.Fecha))
+        Assert.Matches("^\d{6}$", FechaHora.FormatoDate(TipoValor.Hora))
+    End Sub
+
 End Class
