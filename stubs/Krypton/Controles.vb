@@ -4,6 +4,39 @@
 Imports System.ComponentModel
 
 Public Class KryptonForm : Inherits Form
+
+    ''' <summary>
+    ''' Mono's ErrorProvider ignores its DataSource; on Mono the form shows the IDataErrorInfo
+    ''' errors of that source's current object beside each control bound to it.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        Dim tipo As Type = Me.GetType
+        Do While tipo IsNot GetType(KryptonForm)
+            For Each campo As Reflection.FieldInfo In tipo.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly)
+                Dim proveedor As ErrorProvider = TryCast(campo.GetValue(Me), ErrorProvider)
+                Dim origen As BindingSource = If(proveedor Is Nothing, Nothing, TryCast(proveedor.DataSource, BindingSource))
+                If origen Is Nothing Then Continue For
+                Dim muestra As EventHandler = Sub() MuestraErrores(proveedor, origen, Controls)
+                AddHandler origen.CurrentItemChanged, muestra
+                AddHandler origen.ListChanged, Sub() muestra(Nothing, Nothing)
+                muestra(Nothing, Nothing)
+            Next
+            tipo = tipo.BaseType
+        Loop
+    End Sub
+
+    Private Shared Sub MuestraErrores(ByVal proveedor As ErrorProvider, ByVal origen As BindingSource, ByVal controles As Control.ControlCollection)
+        Dim posicion As Integer = origen.CurrencyManager.Position
+        Dim actual As ComponentModel.IDataErrorInfo = If(posicion >= 0 AndAlso posicion < origen.Count, TryCast(origen.Current, ComponentModel.IDataErrorInfo), Nothing)
+        For Each control As Control In controles
+            For Each enlace As Binding In control.DataBindings
+                If enlace.DataSource Is origen Then proveedor.SetError(control, If(actual Is Nothing, "", actual(enlace.BindingMemberInfo.BindingField)))
+            Next
+            MuestraErrores(proveedor, origen, control.Controls)
+        Next
+    End Sub
 End Class
 
 Public Class KryptonPanel : Inherits Panel
@@ -114,6 +147,18 @@ End Class
 Public Class KryptonDataGridView : Inherits DataGridView
     Public ReadOnly Property GridStyles As New DataGridViewStyles
     Public ReadOnly Property StateCommon As New PaletteGridState
+
+    ''' <summary>
+    ''' When a BindingSource gets a shorter list, Mono's grid rebuilds its rows while the position
+    ''' still lies past the end of the new list, and fails: the position is put back into the list.
+    ''' </summary>
+    Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+        Dim origen As BindingSource = TryCast(DataSource, BindingSource)
+        If origen IsNot Nothing AndAlso origen.CurrencyManager.Position >= origen.Count Then
+            GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(origen.CurrencyManager, origen.Count - 1)
+        End If
+        MyBase.OnRowsRemoved(e)
+    End Sub
 End Class
 
 Public Class DataGridViewStyles
