@@ -17,6 +17,8 @@ Public Class frmLstFactura
     ' swapping DataSource refreshes both grids. The sorted wrapper lets column-header clicks
     ' reorder rows without changing the fetched list.
     FacturaCabeceraInfoListBindingSource.DataSource = l
+    ' Mono drops the designer's DataMember while the header source holds only a type: set it again.
+    FacturaDetalleInfoListBindingSource.DataMember = "FacturaDetalleInfoList"
   End Sub
 
 #End Region

@@ -16,6 +16,7 @@ Namespace Csla
         Private m_IsChild As Boolean
         <NonSerialized()> Private m_ValidationRules As ValidationRules
         <NonSerialized()> Private m_Copia As Dictionary(Of FieldInfo, Object)
+        <NonSerialized()> Private m_Padre As IList
 
         Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
@@ -153,7 +154,16 @@ Namespace Csla
             Next
         End Sub
 
+        ''' <summary>
+        ''' Puts back the fields kept by BeginEdit. A new child added to its list and never accepted
+        ''' with EndEdit leaves the list.
+        ''' </summary>
         Public Sub CancelEdit() Implements IEditableObject.CancelEdit
+            If m_Padre IsNot Nothing AndAlso m_IsNew Then
+                Dim padre As IList = m_Padre
+                m_Padre = Nothing
+                padre.Remove(Me)
+            End If
             If m_Copia Is Nothing Then Return
             For Each campo As KeyValuePair(Of FieldInfo, Object) In m_Copia
                 campo.Key.SetValue(Me, campo.Value)
@@ -165,6 +175,12 @@ Namespace Csla
 
         Public Sub EndEdit() Implements IEditableObject.EndEdit
             m_Copia = Nothing
+            m_Padre = Nothing
+        End Sub
+
+        ''' <summary>The list that has just added this child, until the child is accepted.</summary>
+        Private Sub SetParent(ByVal parent As IList) Implements Core.IEditableBusinessObject.SetParent
+            m_Padre = parent
         End Sub
 
         Private Function CamposDeshacer() As List(Of FieldInfo)

@@ -53,6 +53,7 @@ Namespace Csla
             ReadOnly Property IsValid() As Boolean
             Sub MarkNew()
             Sub MarkOld()
+            Sub SetParent(ByVal parent As IList)
         End Interface
     End Namespace
 

@@ -51,6 +51,13 @@ Namespace Csla
             MyBase.RemoveItem(index)
         End Sub
 
+        ''' <summary>A child added here leaves the list again if its first edit is cancelled.</summary>
+        Protected Overrides Function AddNewCore() As Object
+            Dim hijo As C = DirectCast(MyBase.AddNewCore, C)
+            hijo.SetParent(Me)
+            Return hijo
+        End Function
+
         ''' <summary>Every child goes to DeletedList, as with Remove.</summary>
         Protected Overrides Sub ClearItems()
             Do While Count > 0

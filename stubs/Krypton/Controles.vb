@@ -147,6 +147,21 @@ End Class
 Public Class KryptonDataGridView : Inherits DataGridView
     Public ReadOnly Property GridStyles As New DataGridViewStyles
     Public ReadOnly Property StateCommon As New PaletteGridState
+    Private m_Ajuste As DataGridViewAutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+
+    ''' <summary>
+    ''' Mono's grid fails to add columns beside its new row once the columns size themselves: a
+    ''' mode set before the columns takes effect when the grid gets its data source.
+    ''' </summary>
+    Public Shadows Property AutoSizeColumnsMode() As DataGridViewAutoSizeColumnsMode
+        Get
+            Return m_Ajuste
+        End Get
+        Set(ByVal value As DataGridViewAutoSizeColumnsMode)
+            m_Ajuste = value
+            If Columns.Count > 0 Then MyBase.AutoSizeColumnsMode = value
+        End Set
+    End Property
 
     ''' <summary>
     ''' When a BindingSource gets a shorter list, Mono's grid rebuilds its rows while the position
@@ -158,6 +173,25 @@ Public Class KryptonDataGridView : Inherits DataGridView
             GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(origen.CurrencyManager, origen.Count - 1)
         End If
         MyBase.OnRowsRemoved(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's grid keeps the columns bound to the properties of the list it first had: when its
+    ''' BindingSource takes another DataMember, the grid binds to the source again.
+    ''' </summary>
+    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        MyBase.OnDataSourceChanged(e)
+        MyBase.AutoSizeColumnsMode = m_Ajuste
+        Dim origen As BindingSource = TryCast(DataSource, BindingSource)
+        If origen IsNot Nothing Then
+            RemoveHandler origen.DataMemberChanged, AddressOf MiembroCambiado
+            AddHandler origen.DataMemberChanged, AddressOf MiembroCambiado
+        End If
+    End Sub
+
+    Private Sub MiembroCambiado(ByVal sender As Object, ByVal e As EventArgs)
+        DataSource = Nothing
+        DataSource = sender
     End Sub
 End Class
 

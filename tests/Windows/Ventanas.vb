@@ -25,13 +25,27 @@ Public Module Ventanas
         AlAbrir(Function(f) TypeOf f Is T, Sub(f) accion(CType(f, T)))
     End Sub
 
+    Private m_Fallos As New List(Of Exception)
+
+    ''' <summary>Rethrows the first failure met while acting on a window opened by the program.</summary>
+    Public Sub SinFallos()
+        Dim fallos As Exception() = m_Fallos.ToArray
+        m_Fallos.Clear()
+        If fallos.Length > 0 Then Throw New Exception("Fallo en una ventana", fallos(0))
+    End Sub
+
     Private Sub AlAbrir(ByVal busca As Func(Of Form, Boolean), ByVal accion As Action(Of Form))
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
                                    For Each ventana As Form In Application.OpenForms
                                        If ventana.Visible AndAlso busca(ventana) Then
                                            reloj.Dispose()
-                                           accion(ventana)
+                                           Try
+                                               accion(ventana)
+                                           Catch ex As Exception
+                                               m_Fallos.Add(ex)
+                                               ventana.Close()
+                                           End Try
                                            Return
                                        End If
                                    Next
@@ -54,7 +68,7 @@ Public Module Ventanas
     ''' <summary>Types the text into the box and leaves it, so that its binding takes the value.</summary>
     Public Sub Escribe(ByVal caja As Control, ByVal texto As String)
         caja.Text = texto
-        caja.DataBindings(0).WriteValue()
+        If caja.DataBindings.Count > 0 Then caja.DataBindings(0).WriteValue()
     End Sub
 
     ''' <summary>
