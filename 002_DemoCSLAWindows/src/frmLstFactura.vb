@@ -16,6 +16,8 @@ Public Class frmLstFactura
     ' The detail binding source reads its FacturaDetalleInfoList member through this one, so
     ' swapping DataSource refreshes both grids. The sorted wrapper lets column-header clicks
     ' reorder rows without changing the fetched list.
+    ' Mono reads the old position against the new list while it swaps them: start at the first row.
+    FacturaCabeceraInfoListBindingSource.Position = 0
     FacturaCabeceraInfoListBindingSource.DataSource = l
     ' Mono drops the designer's DataMember while the header source holds only a type: set it again.
     FacturaDetalleInfoListBindingSource.DataMember = "FacturaDetalleInfoList"

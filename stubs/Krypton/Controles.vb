@@ -177,7 +177,8 @@ Public Class KryptonDataGridView : Inherits DataGridView
 
     ''' <summary>
     ''' Mono's grid keeps the columns bound to the properties of the list it first had: when its
-    ''' BindingSource takes another DataMember, the grid binds to the source again.
+    ''' BindingSource takes another DataMember, the grid binds to the source again. Mono also
+    ''' raises no DataBindingComplete when the source resets its list; the grid raises it.
     ''' </summary>
     Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
         MyBase.OnDataSourceChanged(e)
@@ -186,7 +187,13 @@ Public Class KryptonDataGridView : Inherits DataGridView
         If origen IsNot Nothing Then
             RemoveHandler origen.DataMemberChanged, AddressOf MiembroCambiado
             AddHandler origen.DataMemberChanged, AddressOf MiembroCambiado
+            RemoveHandler origen.ListChanged, AddressOf ListaCambiada
+            AddHandler origen.ListChanged, AddressOf ListaCambiada
         End If
+    End Sub
+
+    Private Sub ListaCambiada(ByVal sender As Object, ByVal e As ComponentModel.ListChangedEventArgs)
+        If e.ListChangedType = ComponentModel.ListChangedType.Reset Then OnDataBindingComplete(New DataGridViewBindingCompleteEventArgs(e.ListChangedType))
     End Sub
 
     Private Sub MiembroCambiado(ByVal sender As Object, ByVal e As EventArgs)

@@ -24,6 +24,7 @@ Public Class FacturasVentanaTests
 
             Escribe(Miembro(Of TextBox)(f, "txtFiltro"), "Bea")
             f.Buscar(Nothing, EventArgs.Empty)
+            Assert.Empty(m.Textos)
             Assert.Equal(1, f.FacturaCabeceraInfoListKryptonDataGridView.RowCount)
             Assert.Equal({"3 - Clavo"}, Columna(f.FacturaDetalleInfoListDataGridView, 0))
 
