@@ -7,11 +7,14 @@ Public Class KryptonForm : Inherits Form
 
     ''' <summary>
     ''' Mono's ErrorProvider ignores its DataSource; on Mono the form shows the IDataErrorInfo
-    ''' errors of that source's current object beside each control bound to it.
+    ''' errors of that source's current object beside each control bound to it. Mono's
+    ''' BindingSource.EndEdit does not take the values still pending in the controls either, so
+    ''' there the controls write their values as they change.
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
         If Type.GetType("Mono.Runtime") Is Nothing Then Return
+        EscribeAlCambiar(Controls)
         Dim tipo As Type = Me.GetType
         Do While tipo IsNot GetType(KryptonForm)
             For Each campo As Reflection.FieldInfo In tipo.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly)
@@ -25,6 +28,15 @@ Public Class KryptonForm : Inherits Form
             Next
             tipo = tipo.BaseType
         Loop
+    End Sub
+
+    Private Shared Sub EscribeAlCambiar(ByVal controles As Control.ControlCollection)
+        For Each control As Control In controles
+            For Each enlace As Binding In control.DataBindings
+                If enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation Then enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
+            Next
+            EscribeAlCambiar(control.Controls)
+        Next
     End Sub
 
     Private Shared Sub MuestraErrores(ByVal proveedor As ErrorProvider, ByVal origen As BindingSource, ByVal controles As Control.ControlCollection)
