@@ -115,45 +115,15 @@ Public Class ImageStates
 End Class
 
 Public Class KryptonButton : Inherits Button
-    Private m_Values As ContentValues
-
-    Public Sub New()
-        m_Values = New ContentValues(Me)
-    End Sub
-
-    Public ReadOnly Property Values() As ContentValues
-        Get
-            Return m_Values
-        End Get
-    End Property
+    Public ReadOnly Property Values As New ContentValues(Me)
 End Class
 
 Public Class KryptonRadioButton : Inherits RadioButton
-    Private m_Values As ContentValues
-
-    Public Sub New()
-        m_Values = New ContentValues(Me)
-    End Sub
-
-    Public ReadOnly Property Values() As ContentValues
-        Get
-            Return m_Values
-        End Get
-    End Property
+    Public ReadOnly Property Values As New ContentValues(Me)
 End Class
 
 Public Class KryptonLabel : Inherits Label
-    Private m_Values As ContentValues
-
-    Public Sub New()
-        m_Values = New ContentValues(Me)
-    End Sub
-
-    Public ReadOnly Property Values() As ContentValues
-        Get
-            Return m_Values
-        End Get
-    End Property
+    Public ReadOnly Property Values As New ContentValues(Me)
 End Class
 
 Public Class KryptonDataGridView : Inherits DataGridView
