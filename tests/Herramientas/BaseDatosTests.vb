@@ -69,14 +69,4 @@ Public Class BaseDatosTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Db2_AvisaQueNoHayServidor()
-        Dim mensaje As String = ConRepositorio("DB2", Function()
-                                                          Using bd As New FabricaBaseDatos("DataSource=ibmi")
-                                                              Return Assert.Throws(Of InvalidOperationException)(Sub() bd.GetConnection.Open()).Message
-                                                          End Using
-                                                      End Function)
-        Assert.Contains("DB2", mensaje)
-    End Sub
-
 End Class

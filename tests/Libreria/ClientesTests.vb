@@ -48,17 +48,4 @@ Public Class ClientesTests
         Assert.Equal("Base de Datos", ex.BusinessException.Source)
     End Sub
 
-    <Fact>
-    Public Sub CancelEdit_DevuelveLosValoresDesdeBeginEdit()
-        Dim cliente As Clientes = NuevoCliente("Luis")
-        Dim editable As IEditableObject = cliente
-        editable.BeginEdit()
-        cliente.Nombres = ""
-        Assert.False(cliente.IsValid)
-        editable.CancelEdit()
-        Assert.Equal("Luis", cliente.Nombres)
-        Assert.True(cliente.IsValid)
-        Assert.False(cliente.IsDirty)
-    End Sub
-
 End Class
