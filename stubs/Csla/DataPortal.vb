@@ -10,10 +10,6 @@ Namespace Csla
             Return CType(Server.SimpleDataPortal.Ejecutar(Server.SimpleDataPortal.Crear(GetType(T)), "DataPortal_Create", Nothing, "Create"), T)
         End Function
 
-        Public Shared Function Create(Of T)(ByVal criteria As Object) As T
-            Return CType(Server.SimpleDataPortal.Ejecutar(Server.SimpleDataPortal.Crear(GetType(T)), "DataPortal_Create", criteria, "Create"), T)
-        End Function
-
         Public Shared Function Fetch(Of T)(ByVal criteria As Object) As T
             Return CType(Server.SimpleDataPortal.Ejecutar(Server.SimpleDataPortal.Crear(GetType(T)), "DataPortal_Fetch", criteria, "Fetch"), T)
         End Function

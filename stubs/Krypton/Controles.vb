@@ -41,7 +41,7 @@ Public Class KryptonForm : Inherits Form
 
     Private Shared Sub MuestraErrores(ByVal proveedor As ErrorProvider, ByVal origen As BindingSource, ByVal controles As Control.ControlCollection)
         Dim posicion As Integer = origen.CurrencyManager.Position
-        Dim actual As ComponentModel.IDataErrorInfo = If(posicion >= 0 AndAlso posicion < origen.Count, TryCast(origen.Current, ComponentModel.IDataErrorInfo), Nothing)
+        Dim actual As IDataErrorInfo = If(posicion >= 0 AndAlso posicion < origen.Count, TryCast(origen.Current, IDataErrorInfo), Nothing)
         For Each control As Control In controles
             For Each enlace As Binding In control.DataBindings
                 If enlace.DataSource Is origen Then proveedor.SetError(control, If(actual Is Nothing, "", actual(enlace.BindingMemberInfo.BindingField)))
@@ -174,8 +174,8 @@ Public Class KryptonDataGridView : Inherits DataGridView
         End If
     End Sub
 
-    Private Sub ListaCambiada(ByVal sender As Object, ByVal e As ComponentModel.ListChangedEventArgs)
-        If e.ListChangedType = ComponentModel.ListChangedType.Reset Then OnDataBindingComplete(New DataGridViewBindingCompleteEventArgs(e.ListChangedType))
+    Private Sub ListaCambiada(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+        If e.ListChangedType = ListChangedType.Reset Then OnDataBindingComplete(New DataGridViewBindingCompleteEventArgs(e.ListChangedType))
     End Sub
 
     Private Sub MiembroCambiado(ByVal sender As Object, ByVal e As EventArgs)

@@ -1,5 +1,4 @@
 Imports DemoCSLA.Windows
-Imports DemoCSLA.Libreria.Editables
 
 Public Class FacturasVentanaTests
 
