@@ -16,8 +16,9 @@ Public Class frmLstFactura
     ' The detail binding source reads its FacturaDetalleInfoList member through this one, so
     ' swapping DataSource refreshes both grids. The sorted wrapper lets column-header clicks
     ' reorder rows without changing the fetched list.
-    ' Mono reads the old position against the new list while it swaps them: start at the first row.
-    FacturaCabeceraInfoListBindingSource.Position = 0
+    ' Mono reads the old position against the new list while it swaps them (-1 after a search that
+    ' found nothing): the detail source leaves its member until the new list is in.
+    FacturaDetalleInfoListBindingSource.DataMember = ""
     FacturaCabeceraInfoListBindingSource.DataSource = l
     ' Mono drops the designer's DataMember while the header source holds only a type: set it again.
     FacturaDetalleInfoListBindingSource.DataMember = "FacturaDetalleInfoList"

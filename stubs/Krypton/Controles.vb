@@ -9,9 +9,11 @@ Public Class KryptonForm : Inherits Form
     ''' Mono's ErrorProvider ignores its DataSource; on Mono the form shows the IDataErrorInfo
     ''' errors of that source's current object beside each control bound to it. Mono's
     ''' BindingSource.EndEdit does not take the values still pending in the controls either, so
-    ''' there the controls write their values as they change.
+    ''' there the controls write their values as they change. Bindings and edits that Mono leaves
+    ''' undone are mended in EnlazaDeNuevo and SigueAlObjeto.
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then EnlazaDeNuevo(Controls)
         MyBase.OnLoad(e)
         If Type.GetType("Mono.Runtime") Is Nothing Then Return
         EscribeAlCambiar(Controls)
@@ -30,13 +32,50 @@ Public Class KryptonForm : Inherits Form
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Under Mono a control that reads its BindingContext copies its parent's with no
+    ''' BindingContextChanged, and a binding hooks to its source only on that event: in an MDI child
+    ''' opened after another one, the grid copies MainForm's context into its containers and the
+    ''' form's event stops there. Each bound control takes its parent's context again, with the event.
+    ''' </summary>
+    Private Shared Sub EnlazaDeNuevo(ByVal controles As Control.ControlCollection)
+        For Each control As Control In controles
+            If control.DataBindings.Count > 0 AndAlso control.BindingContext IsNot Nothing Then control.BindingContext = Nothing
+            EnlazaDeNuevo(control.Controls)
+        Next
+    End Sub
+
     Private Shared Sub EscribeAlCambiar(ByVal controles As Control.ControlCollection)
         For Each control As Control In controles
             For Each enlace As Binding In control.DataBindings
                 If enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation Then enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
+                Dim origen As BindingSource = TryCast(enlace.DataSource, BindingSource)
+                If origen Is Nothing Then Continue For
+                RemoveHandler origen.ListChanged, AddressOf SigueAlObjeto
+                AddHandler origen.ListChanged, AddressOf SigueAlObjeto
             Next
             EscribeAlCambiar(control.Controls)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Mono's CurrencyManager opens an edit on its current object (IEditableObject.BeginEdit) only
+    ''' when its position leaves -1, and passes the object's changes on to the controls only while
+    ''' that edit is open: after the first EndEdit or CancelEdit (Grabar, Cancelar) the controls
+    ''' stopped following their object, and Cancelar undid nothing. As on .NET, a new current object
+    ''' gets its edit, and the controls follow the object's changes.
+    ''' </summary>
+    Private Shared Sub SigueAlObjeto(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+        Dim gestor As CurrencyManager = CType(sender, BindingSource).CurrencyManager
+        Dim privado As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        If gestor.Position < 0 Then Return
+        If e.ListChangedType = ListChangedType.Reset Then
+            GetType(CurrencyManager).GetMethod("BeginEdit", privado).Invoke(gestor, Nothing)
+        ElseIf e.ListChangedType = ListChangedType.ItemChanged AndAlso Not CBool(GetType(CurrencyManager).GetField("editing", privado).GetValue(gestor)) Then
+            For Each enlace As Binding In gestor.Bindings
+                enlace.ReadValue()
+            Next
+        End If
     End Sub
 
     Private Shared Sub MuestraErrores(ByVal proveedor As ErrorProvider, ByVal origen As BindingSource, ByVal controles As Control.ControlCollection)

@@ -11,7 +11,8 @@ Public Class ClientesVentanaTests
     Public Sub Clientes_ListaOrdenadaNuevoYErrorDeNombres()
         NuevoCliente("Zoe")
         NuevoCliente("Ana")
-        Using m As New Mensajes, f As frmMntClientes = Muestra(New frmMntClientes)
+        Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
+            Dim f As frmMntClientes = Abre(Of frmMntClientes)(principal, principal.ToolClientes)
             Assert.Equal({"Ana", "Zoe"}, Columna(f.ClientesInfoListKryptonDataGridView, 1))
 
             f.Nuevo(Nothing, EventArgs.Empty)
@@ -28,9 +29,16 @@ Public Class ClientesVentanaTests
     End Sub
 
     <Fact>
-    Public Sub Clientes_EditarCancelarYGrabar()
+    Public Sub Clientes_TrasUnGrabarFallido_EditarCancelarYGrabar()
         Dim ana As Clientes = NuevoCliente("Ana")
-        Using m As New Mensajes, f As frmMntClientes = Muestra(New frmMntClientes)
+        Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
+            Dim f As frmMntClientes = Abre(Of frmMntClientes)(principal, principal.ToolClientes)
+            f.Nuevo(Nothing, EventArgs.Empty)
+            f.Grabar(Nothing, EventArgs.Empty)
+            Assert.Single(m.Textos)
+            m.Textos.Clear()
+            f.Cancelar(Nothing, EventArgs.Empty)
+
             DobleClic(f.ClientesInfoListKryptonDataGridView, 0)
             Assert.Equal("Ana", f.NombresTextBox.Text)
             Escribe(f.NombresTextBox, "Anabel")
@@ -42,6 +50,11 @@ Public Class ClientesVentanaTests
             f.Grabar(Nothing, EventArgs.Empty)
             Assert.Equal("Anabel", Clientes.GetClientes(ana.IdCliente).Nombres)
             Assert.Equal({"Anabel"}, Columna(f.ClientesInfoListKryptonDataGridView, 1))
+
+            DobleClic(f.ClientesInfoListKryptonDataGridView, 0)
+            Escribe(f.NombresTextBox, "Anita")
+            f.Cancelar(Nothing, EventArgs.Empty)
+            Assert.Equal("Anabel", f.NombresTextBox.Text)
             Assert.Empty(m.Textos)
         End Using
     End Sub
@@ -49,7 +62,8 @@ Public Class ClientesVentanaTests
     <Fact>
     Public Sub Clientes_EliminarYActualizar()
         NuevoCliente("Ana")
-        Using m As New Mensajes(DialogResult.Yes), f As frmMntClientes = Muestra(New frmMntClientes)
+        Using m As New Mensajes(DialogResult.Yes), principal As MainForm = Muestra(New MainForm)
+            Dim f As frmMntClientes = Abre(Of frmMntClientes)(principal, principal.ClientesToolStripMenuItem)
             Ejecuta("INSERT INTO Clientes (IdCliente, Nombres) VALUES ('c2', 'Beatriz')")
             f.Actualizar(Nothing, EventArgs.Empty)
             Assert.Equal({"Ana", "Beatriz"}, Columna(f.ClientesInfoListKryptonDataGridView, 1))

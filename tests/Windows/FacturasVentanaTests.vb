@@ -10,7 +10,8 @@ Public Class FacturasVentanaTests
     Public Sub Facturas_ListaConLineasYBusquedaPorClienteYNumero()
         NuevaFactura(NuevoCliente("Ana"), NuevoProducto("Tornillo", 1D), NuevoProducto("Tuerca", 2D))
         NuevaFactura(NuevoCliente("Beatriz"), NuevoProducto("Clavo", 3D))
-        Using m As New Mensajes, f As frmLstFactura = Muestra(New frmLstFactura)
+        Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
+            Dim f As frmLstFactura = Abre(Of frmLstFactura)(principal, principal.ToolFacturas)
             f.Buscar(Nothing, EventArgs.Empty)
             Application.DoEvents()
             Assert.Equal(2, f.FacturaCabeceraInfoListKryptonDataGridView.RowCount)
@@ -21,6 +22,10 @@ Public Class FacturasVentanaTests
             Assert.Equal({"1 - Tornillo", "2 - Tuerca"}, Columna(f.FacturaDetalleInfoListDataGridView, 0).OrderBy(Function(c) c))
             Assert.Equal("Número de Filas: 2", f.grpDetalles.ValuesSecondary.Description)
 
+            ' A search that finds nothing, then one that finds an invoice.
+            Escribe(Miembro(Of TextBox)(f, "txtFiltro"), "Zz")
+            f.Buscar(Nothing, EventArgs.Empty)
+            Assert.Equal(0, f.FacturaCabeceraInfoListKryptonDataGridView.RowCount)
             Escribe(Miembro(Of TextBox)(f, "txtFiltro"), "Bea")
             f.Buscar(Nothing, EventArgs.Empty)
             Assert.Empty(m.Textos)
@@ -41,9 +46,14 @@ Public Class FacturasVentanaTests
         NuevoCliente("Ana", "García")
         NuevoProducto("Tornillo", 2.5D)
         NuevoProducto("Tuerca", 10D)
-        Using m As New Mensajes, f As frmLstFactura = Muestra(New frmLstFactura)
+        Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
+            Dim f As frmLstFactura = Abre(Of frmLstFactura)(principal, principal.ToolFacturas)
             AlAbrir(Of frmMntFacturaCabecera)(
                 Sub(cab)
+                    ' Grabar with no customer fails first.
+                    cab.Grabar(Nothing, EventArgs.Empty)
+                    Assert.Single(m.Textos)
+                    m.Textos.Clear()
                     AlAbrir(Of frmPromptCliente)(Sub(p) BuscaYAcepta(p, "An", 0))
                     cab.btnBuscar.PerformClick()
                     Assert.Equal("Ana García", cab.ClienteTextBox.Text)
@@ -77,13 +87,15 @@ Public Class FacturasVentanaTests
                     cab.btnDel.PerformClick()
                     Assert.Equal({"2 - Tuerca"}, Columna(cab.FacturaDetallesKryptonDataGridView, 1))
                     Assert.Equal(30D, CDec(cab.SubTotalTextBox.Text))
+                    Assert.Equal(5.7D, CDec(cab.ImpuestoTextBox.Text))
+                    Assert.Equal(35.7D, CDec(cab.TotalTextBox.Text))
                     cab.Grabar(Nothing, EventArgs.Empty)
                 End Sub)
             f.Nuevo(Nothing, EventArgs.Empty)
             SinFallos()
 
             Assert.Equal(1, f.FacturaCabeceraInfoListKryptonDataGridView.RowCount)
-            Assert.Equal("30.00", Ejecuta("SELECT SubTotal FROM FacturaCabecera").ToString.Replace(",", "."))
+            Assert.Equal("30.00 5.70 35.70", Ejecuta("SELECT CONCAT_WS(' ', SubTotal, Impuestos, Total) FROM FacturaCabecera"))
             Assert.Equal(3, CInt(Ejecuta("SELECT Cantidad FROM FacturaDetalle")))
             Assert.Equal({"Este producto ya está en la lista"}, m.Textos)
         End Using
@@ -92,7 +104,8 @@ Public Class FacturasVentanaTests
     <Fact>
     Public Sub Facturas_EditarYEliminar()
         NuevaFactura(NuevoCliente("Ana"), NuevoProducto("Tornillo", 1D), NuevoProducto("Tuerca", 2D))
-        Using m As New Mensajes(DialogResult.Yes), f As frmLstFactura = Muestra(New frmLstFactura)
+        Using m As New Mensajes(DialogResult.Yes), principal As MainForm = Muestra(New MainForm)
+            Dim f As frmLstFactura = Abre(Of frmLstFactura)(principal, principal.FacturasToolStripMenuItem)
             f.Buscar(Nothing, EventArgs.Empty)
             Dim lineas As List(Of String) = Nothing
             AlAbrir(Of frmMntFacturaCabecera)(Sub(cab)

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports DemoCSLA.Windows
 
 ''' <summary>Helpers to drive the program's windows as a user does, with no modal box left waiting.</summary>
 Public Module Ventanas
@@ -8,6 +9,13 @@ Public Module Ventanas
         ventana.Show()
         Application.DoEvents()
         Return ventana
+    End Function
+
+    ''' <summary>Opens the window with MainForm's toolbar button or menu item, as an MDI child, as the user does.</summary>
+    Public Function Abre(Of T As Form)(ByVal principal As MainForm, ByVal opcion As ToolStripItem) As T
+        opcion.PerformClick()
+        Application.DoEvents()
+        Return principal.MdiChildren.OfType(Of T).Single
     End Function
 
     ''' <summary>A protected member of a form, such as a template's toolbar button.</summary>
