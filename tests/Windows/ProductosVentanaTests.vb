@@ -7,7 +7,7 @@ Public Class ProductosVentanaTests
     End Sub
 
     <Fact>
-    Public Sub Productos_TrasClientes_NuevoConElSiguienteCodigoYDescripcionObligatoria()
+    Public Sub Productos_TrasClientesYAbiertoOtraVez_NuevoConElSiguienteCodigoYDescripcionObligatoria()
         NuevoProducto("Tornillo", 2D)
         Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
             Abre(Of frmMntClientes)(principal, principal.ToolClientes)
@@ -26,21 +26,15 @@ Public Class ProductosVentanaTests
             Escribe(f.DescripcionTextBox, "Tuerca M6")
             f.Grabar(Nothing, EventArgs.Empty)
             Assert.Equal("Tuerca M6", Ejecuta("SELECT Descripcion FROM Producto WHERE Codigo = 2"))
-            Assert.Empty(m.Textos)
-        End Using
-    End Sub
 
-    <Fact>
-    Public Sub Productos_CerradoYAbiertoOtraVez_NuevoGraba()
-        Using m As New Mensajes, principal As MainForm = Muestra(New MainForm)
-            Abre(Of frmMntProductos)(principal, principal.ProductosToolStripMenuItem).Close()
-            Dim f As frmMntProductos = Abre(Of frmMntProductos)(principal, principal.ToolProductos)
+            ' Closed and opened again, the window still binds.
+            f.Close()
+            f = Abre(Of frmMntProductos)(principal, principal.ProductosToolStripMenuItem)
             f.Nuevo(Nothing, EventArgs.Empty)
-            Application.DoEvents()
-            Assert.Equal("1", f.CodigoTextBox.Text)
+            Assert.Equal("3", f.CodigoTextBox.Text)
             Escribe(f.DescripcionTextBox, "Arandela")
             f.Grabar(Nothing, EventArgs.Empty)
-            Assert.Equal("Arandela", Ejecuta("SELECT Descripcion FROM Producto WHERE Codigo = 1"))
+            Assert.Equal("Arandela", Ejecuta("SELECT Descripcion FROM Producto WHERE Codigo = 3"))
             Assert.Empty(m.Textos)
         End Using
     End Sub
