@@ -79,9 +79,9 @@ Public Module FechaHora
                 VB_Cadena = VB_Dia & "/" & VB_Mes & "/" & VB_Anno
             Case TipoValor.Hora
                 Dim longitud As Integer = VB_Cadena.Length
-                ' An hour before 10 loses its leading zero as an integer: 93000 becomes
-                ' "093000" and then "09:30:00". Only five-digit values are padded.
-                If longitud = 5 Then VB_Cadena = "0" & Valor.ToString
+                ' An hour before 10 loses its leading zeros as an integer: 93000 becomes
+                ' "093000" and then "09:30:00", and 3000 becomes "00:30:00".
+                If longitud < 6 Then VB_Cadena = Format(Valor, "000000")
                 VB_Hora = Left(VB_Cadena, 2)
                 VB_Minuto = Mid(VB_Cadena, 3, 2)
                 VB_Segundo = Right(VB_Cadena, 2)

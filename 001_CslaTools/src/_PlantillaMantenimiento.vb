@@ -314,12 +314,12 @@ Partial Public Class _PlantillaMantenimiento
                 ToolNuevo.Enabled = False
                 ToolActualizar.Enabled = False
                 Exit Sub
-            ' ToolActualizar is not set here, so it keeps whatever state the previous action left.
             Case TipoAccion.Editar
                 ToolNuevo.Enabled = False
                 ToolGrabar.Enabled = True
                 ToolCancelar.Enabled = True
                 ToolEliminar.Enabled = True
+                ToolActualizar.Enabled = False
                 Exit Sub
             ' This gives the same button state as Inicio, Grabar and Cancelar: only Nuevo and
             ' Actualizar are enabled.

@@ -140,7 +140,10 @@ Public Class _PlantillaPrompt
         Me.Cursor = Cursors.WaitCursor
         ' Only an exact empty string is rejected, so spaces pass. Subclasses that hide txtFiltro
         ' may search with no value.
-        If Me.txtFiltro.Text = String.Empty AndAlso Me.txtFiltro.Visible Then Throw New CslaToolsException(My.Resources.Resources.IngresaCriterios)
+        If Me.txtFiltro.Text = String.Empty AndAlso Me.txtFiltro.Visible Then
+            Me.Cursor = Cursors.Arrow
+            Throw New CslaToolsException(My.Resources.Resources.IngresaCriterios)
+        End If
     End Sub
     Private Sub Filtro(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFiltro.KeyPress
         ' Enter runs the search; marking it handled stops the key from reaching the text box.

@@ -49,7 +49,7 @@ Public Class frmMntClientes
         Try
             ' Pushes pending edits from the bound controls into m_Clientes before saving.
             ClientesBindingSource.EndEdit()
-            m_Clientes.Save()
+            m_Clientes = m_Clientes.Save()
 
             'Actualiza
             Actualizar(sender, e)

@@ -101,7 +101,7 @@ Public Class frmMntFacturaCabecera
         Try
             ' Commit pending edits from the bound controls into the object before saving.
             Me.FacturaCabeceraBindingSource.EndEdit()
-            Me.m_FacturaCabecera.Save()
+            Me.m_FacturaCabecera = Me.m_FacturaCabecera.Save()
             MyBase.Grabar(sender, e)
         Catch exDp As Csla.DataPortalException
             MsgBox(exDp.BusinessException.Message, MsgBoxStyle.Critical, exDp.BusinessException.Source)

@@ -40,7 +40,7 @@ Public Class frmMntProductos
             ProductoBindingSource.EndEdit()
 
             ' Grabando la informacion 
-            m_Producto.Save()
+            m_Producto = m_Producto.Save()
 
             ' The list is reloaded before the base step, so the saved product shows up in the
             ' grid.

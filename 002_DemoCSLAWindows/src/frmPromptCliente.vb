@@ -11,14 +11,18 @@ Public Class frmPromptCliente
 #Region " Interface "
 
     Public Overrides Sub Buscar(ByVal sender As Object, ByVal e As System.EventArgs)
-        MyBase.Buscar(sender, e)
+        Try
+            MyBase.Buscar(sender, e)
 
-        Dim Criteria As New SoloLectura.ClientesInfoList.FiltroCriteria
+            Dim Criteria As New SoloLectura.ClientesInfoList.FiltroCriteria
 
-        Criteria.Campo = CriterioBusqueda
-        Criteria.Valor = txtFiltro.Text
+            Criteria.Campo = CriterioBusqueda
+            Criteria.Valor = txtFiltro.Text
 
-        Me.OrdenarLista(SoloLectura.ClientesInfoList.GetClientesInfoList(Criteria))
+            Me.OrdenarLista(SoloLectura.ClientesInfoList.GetClientesInfoList(Criteria))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Buscar")
+        End Try
     End Sub
 
     Public Overrides Sub Aceptar(ByVal sender As Object, ByVal e As System.EventArgs)

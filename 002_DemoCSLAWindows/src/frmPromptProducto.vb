@@ -8,12 +8,16 @@ Public Class frmPromptProducto
     End Sub
 
     Public Overrides Sub Buscar(ByVal sender As Object, ByVal e As System.EventArgs)
-        MyBase.Buscar(sender, e)
-        Dim Filtro As New ProductoInfoList.FiltroCriteria
-        Filtro.Campo = CriterioBusqueda
-        Filtro.Valor = txtFiltro.Text
+        Try
+            MyBase.Buscar(sender, e)
+            Dim Filtro As New ProductoInfoList.FiltroCriteria
+            Filtro.Campo = CriterioBusqueda
+            Filtro.Valor = txtFiltro.Text
 
-        OrdenarLista(ProductoInfoList.GetProductoInfoList(Filtro))
+            OrdenarLista(ProductoInfoList.GetProductoInfoList(Filtro))
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Buscar")
+        End Try
     End Sub
 
     Public Overrides Sub Aceptar(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -1,5 +1,6 @@
 -- Esquema de la base de datos de DemoCSLA (MariaDB / MySQL).
--- Las líneas de una factura se eliminan con su factura y con su producto (ON DELETE CASCADE).
+-- Las líneas de una factura se eliminan con su producto (ON DELETE CASCADE); FacturaCabecera
+-- elimina las suyas antes que la factura.
 
 CREATE TABLE IF NOT EXISTS Clientes (
     IdCliente VARCHAR(36) NOT NULL PRIMARY KEY,
@@ -36,7 +37,7 @@ CREATE TABLE IF NOT EXISTS FacturaDetalle (
     PrecioUnitario DECIMAL(18, 2) NOT NULL,
     Total DECIMAL(18, 2) NOT NULL,
     CONSTRAINT FK_FacturaDetalle_FacturaCabecera FOREIGN KEY (IdFacturaCabecera)
-        REFERENCES FacturaCabecera (IdFacturaCabecera) ON DELETE CASCADE,
+        REFERENCES FacturaCabecera (IdFacturaCabecera),
     CONSTRAINT FK_FacturaDetalle_Producto FOREIGN KEY (IdProducto)
         REFERENCES Producto (IdProducto) ON DELETE CASCADE
 ) ENGINE = InnoDB DEFAULT CHARSET = utf8mb4;

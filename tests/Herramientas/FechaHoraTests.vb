@@ -8,6 +8,7 @@ Public Class FechaHoraTests
         Assert.Equal("090507", FechaHora.FormatoDate(New Date(2026, 3, 15, 9, 5, 7), TipoValor.Hora))
         Assert.Equal("15/03/2026", FechaHora.FormatoDate(20260315, TipoValor.Fecha))
         Assert.Equal("09:30:00", FechaHora.FormatoDate(93000, TipoValor.Hora))
+        Assert.Equal("00:30:00", FechaHora.FormatoDate(3000, TipoValor.Hora))
         Assert.Equal("13:30:00", FechaHora.FormatoDate(133000, TipoValor.Hora))
     End Sub
 

@@ -21,12 +21,9 @@ Public Class PlantillasTests
             f.Cancelar(Nothing, EventArgs.Empty)
             Assert.Equal("10001", estado())
             f.Editar(Nothing, EventArgs.Empty)
-            Assert.Equal("01111", estado())
+            Assert.Equal("01110", estado())
             f.Grabar(Nothing, EventArgs.Empty)
             Assert.Equal("10001", estado())
-            f.Nuevo(Nothing, EventArgs.Empty)
-            f.Editar(Nothing, EventArgs.Empty)
-            Assert.Equal("01110", estado())
             f.Eliminar(Nothing, EventArgs.Empty)
             Assert.Equal("10001", estado())
         End Using

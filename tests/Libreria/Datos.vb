@@ -34,9 +34,6 @@ Public Module Datos
         For Each prod As Producto In productos
             AgregaLinea(factura, prod, 2)
         Next
-        ' The form's bound text boxes read Impuesto and Total before the save.
-        Dim impuesto As Decimal = factura.Impuesto
-        Dim total As Decimal = factura.Total
         Return factura.Save
     End Function
 

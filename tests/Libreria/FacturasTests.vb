@@ -12,6 +12,8 @@ Public Class FacturasTests
         Dim cliente As Clientes = NuevoCliente("Ana", "García")
         Dim factura As FacturaCabecera = NuevaFactura(cliente, NuevoProducto("Tornillo", 2.5D), NuevoProducto("Tuerca", 10D))
 
+        Assert.Equal("25.00 4.75 29.75", Ejecuta("SELECT CONCAT_WS(' ', SubTotal, Impuestos, Total) FROM FacturaCabecera"))
+
         Dim leida As FacturaCabecera = FacturaCabecera.GetFacturaCabecera(factura.IdFacturaCabecera)
         Assert.Equal(2, leida.FacturaDetalles.Count)
         Assert.Equal("Ana García", leida.Cliente)
@@ -82,6 +84,11 @@ Public Class FacturasTests
         Dim centesima As FacturaCabecera = FacturaCabecera.NewFacturaCabecera
         Assert.Equal(100, centesima.Numero)
         Assert.Equal(5, centesima.Serie)
+        centesima.IdCliente = cliente.IdCliente
+        centesima.Save()
+        Dim siguiente As FacturaCabecera = FacturaCabecera.NewFacturaCabecera
+        Assert.Equal(101, siguiente.Numero)
+        Assert.Equal(5, siguiente.Serie)
     End Sub
 
 End Class

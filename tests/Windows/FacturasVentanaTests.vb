@@ -54,9 +54,16 @@ Public Class FacturasVentanaTests
                     cab.Grabar(Nothing, EventArgs.Empty)
                     Assert.Single(m.Textos)
                     m.Textos.Clear()
-                    AlAbrir(Of frmPromptCliente)(Sub(p) BuscaYAcepta(p, "An", 0))
+                    AlAbrir(Of frmPromptCliente)(Sub(p)
+                                                     ' A search with no value is refused with a message.
+                                                     p.Buscar(Nothing, EventArgs.Empty)
+                                                     Assert.Equal(Cursors.Arrow, p.Cursor)
+                                                     BuscaYAcepta(p, "An", 0)
+                                                 End Sub)
                     cab.btnBuscar.PerformClick()
                     Assert.Equal("Ana García", cab.ClienteTextBox.Text)
+                    Assert.Equal({"Ingrese un valor para la búsqueda."}, m.Textos)
+                    m.Textos.Clear()
 
                     AgregaLinea(cab, "Tornillo", 4)
                     AgregaLinea(cab, "Tuerca", 1)

@@ -51,7 +51,7 @@ Public Class Clientes : Inherits Csla.BusinessBase(Of Clientes)
             Return Me.m_Nombres
         End Get
         Set(ByVal value As String)
-            CanReadProperty("Nombres", True)
+            CanWriteProperty("Nombres", True)
             If m_Nombres <> value Then
                 m_Nombres = value
                 PropertyHasChanged("Nombres")
@@ -66,7 +66,7 @@ Public Class Clientes : Inherits Csla.BusinessBase(Of Clientes)
             Return Me.m_Apellidos
         End Get
         Set(ByVal value As String)
-            CanReadProperty("Apellidos", True)
+            CanWriteProperty("Apellidos", True)
             If Me.m_Apellidos <> value Then
                 m_Apellidos = value
                 PropertyHasChanged("Apellidos")
@@ -81,7 +81,7 @@ Public Class Clientes : Inherits Csla.BusinessBase(Of Clientes)
             Return Me.m_Correo
         End Get
         Set(ByVal value As String)
-            CanReadProperty("Correo", True)
+            CanWriteProperty("Correo", True)
             If m_Correo <> value Then
                 m_Correo = value
                 PropertyHasChanged("Correo")
@@ -96,7 +96,7 @@ Public Class Clientes : Inherits Csla.BusinessBase(Of Clientes)
             Return Me.m_Edad
         End Get
         Set(ByVal value As Integer)
-            CanReadProperty("Edad", True)
+            CanWriteProperty("Edad", True)
             If Not m_Edad = value Then
                 m_Edad = value
                 PropertyHasChanged("Edad")

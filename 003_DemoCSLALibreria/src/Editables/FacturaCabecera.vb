@@ -72,7 +72,7 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
             Return Me.m_IdCliente
         End Get
         Set(ByVal Value As String)
-            CanReadProperty("IdCliente", True)
+            CanWriteProperty("IdCliente", True)
             If m_IdCliente <> Value Then
                 m_IdCliente = Value
                 PropertyHasChanged("IdCliente")
@@ -102,7 +102,7 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
     ''' </summary>
     Public WriteOnly Property Nombres() As String
         Set(ByVal Value As String)
-            CanReadProperty("Nombres", True)
+            CanWriteProperty("Nombres", True)
             If m_Nombres <> Value Then
                 m_Nombres = Value
                 PropertyHasChanged("Nombres")
@@ -113,7 +113,7 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
     Private m_Apellidos As String = String.Empty
     Public WriteOnly Property Apellidos() As String
         Set(ByVal Value As String)
-            CanReadProperty("Apellidos", True)
+            CanWriteProperty("Apellidos", True)
             If m_Apellidos <> Value Then
                 m_Apellidos = Value
                 PropertyHasChanged("Apellidos")
@@ -158,7 +158,7 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
             Return Me.m_Fecha
         End Get
         Set(ByVal Value As String)
-            CanReadProperty("Fecha", True)
+            CanWriteProperty("Fecha", True)
             If m_Fecha <> Value Then
                 m_Fecha = Value
                 PropertyHasChanged("Fecha")
@@ -205,9 +205,8 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
     Public ReadOnly Property Total() As Decimal
         Get
             CanReadProperty("Total", True)
-            ' Total adds the stored m_Impuesto, which is refreshed only when Impuesto is read.
-            ' With SubTotal 100, reading Impuesto first makes Total 119.
-            Me.m_Total = m_SubTotal + m_Impuesto
+            ' Total adds the tax of the current SubTotal: SubTotal 100 makes Total 119.
+            Me.m_Total = m_SubTotal + Impuesto
             Return Me.m_Total
         End Get
     End Property
@@ -410,8 +409,7 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
     Private Sub DoInsertUpdate(ByVal cmd As IDbCommand)
         With Me
             Using FabricaBD As New Csla.Tools.FabricaBaseDatos()
-                ' Impuestos and Total are sent from the fields, so they hold whatever was last
-                ' computed or loaded.
+                ' Impuestos and Total are computed again from SubTotal before they are sent.
                 cmd.Parameters.Add(FabricaBD.SetParameter("@IdFacturaCabecera", .m_IdFacturaCabecera))
                 cmd.Parameters.Add(FabricaBD.SetParameter("@IdCliente", .m_IdCliente))
                 cmd.Parameters.Add(FabricaBD.SetParameter("@Numero", .m_Numero))
@@ -420,8 +418,8 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
                 ' written.
                 cmd.Parameters.Add(FabricaBD.SetParameter("@Fecha", FechaHora.FormatoDate(CDate(.m_Fecha), TipoValor.Fecha)))
                 cmd.Parameters.Add(FabricaBD.SetParameter("@SubTotal", .m_SubTotal))
-                cmd.Parameters.Add(FabricaBD.SetParameter("@Impuestos", .m_Impuesto))
-                cmd.Parameters.Add(FabricaBD.SetParameter("@Total", .m_Total))
+                cmd.Parameters.Add(FabricaBD.SetParameter("@Impuestos", .Impuesto))
+                cmd.Parameters.Add(FabricaBD.SetParameter("@Total", .Total))
             End Using
         End With
     End Sub
@@ -435,6 +433,9 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
     ''' </summary>
     <Transactional(TransactionalTypes.TransactionScope)> _
     Private Overloads Sub DataPortal_Delete(ByVal criteria As Criteria)
+        ' The shared delete starts from the constructor's empty list, so the saved lines are
+        ' loaded first.
+        DataPortal_Fetch(criteria)
         Using FabricaBD As New Csla.Tools.FabricaBaseDatos(Modulos.CadenaConexion)
             Using conn As IDbConnection = FabricaBD.GetConnection
                 conn.Open()
@@ -541,11 +542,13 @@ Public Class FacturaCabecera : Inherits Csla.BusinessBase(Of FacturaCabecera)
 
                         cmd.CommandText = "SELECT MAX(Serie) FROM FacturaCabecera"
                         ' A new series starts only on multiples of 100. Numero 200 with highest
-                        ' Serie 2 gives Serie 3, and Numero 201 gives Serie 1.
+                        ' Serie 2 gives Serie 3, and Numero 201 keeps Serie 3.
                         If ultimoCorrelativo Mod 100 = 0 Then
                             If Not cmd.ExecuteScalar() Is Nothing Then
                                 Me.Serie = CType(cmd.ExecuteScalar(), Integer) + 1
                             End If
+                        ElseIf Not cmd.ExecuteScalar() Is DBNull.Value Then
+                            Me.Serie = CType(cmd.ExecuteScalar(), Integer)
                         Else
                             Me.Serie = 1
                         End If

@@ -40,7 +40,7 @@ Namespace Editables
                 Return m_IdProducto
             End Get
             Set(ByVal value As String)
-                Me.CanReadProperty("IdProducto", True)
+                Me.CanWriteProperty("IdProducto", True)
                 If m_IdProducto <> value Then
                     m_IdProducto = value
                     Me.PropertyHasChanged("IdProducto")
@@ -74,7 +74,7 @@ Namespace Editables
         ''' </summary>
         Public WriteOnly Property Codigo() As String
             Set(ByVal value As String)
-                Me.CanReadProperty("Codigo", True)
+                Me.CanWriteProperty("Codigo", True)
                 If m_Codigo <> value Then
                     m_Codigo = value
                     Me.PropertyHasChanged("Codigo")
@@ -88,7 +88,7 @@ Namespace Editables
         ''' </summary>
         Public WriteOnly Property Descripcion() As String
             Set(ByVal value As String)
-                Me.CanReadProperty("Descripcion", True)
+                Me.CanWriteProperty("Descripcion", True)
                 If m_Descripcion <> value Then
                     m_Descripcion = value
                     Me.PropertyHasChanged("Descripcion")
@@ -107,7 +107,7 @@ Namespace Editables
                 Return m_Cantidad
             End Get
             Set(ByVal value As Integer)
-                Me.CanReadProperty("Cantidad", True)
+                Me.CanWriteProperty("Cantidad", True)
                 If m_Cantidad <> value Then
                     m_Cantidad = value
                     Me.PropertyHasChanged("Cantidad")
@@ -126,7 +126,7 @@ Namespace Editables
                 Return m_PrecioUnitario
             End Get
             Set(ByVal value As Decimal)
-                Me.CanReadProperty("PrecioUnitario", True)
+                Me.CanWriteProperty("PrecioUnitario", True)
                 If m_PrecioUnitario <> value Then
                     m_PrecioUnitario = value
                     Me.PropertyHasChanged("PrecioUnitario")
@@ -289,7 +289,7 @@ Namespace Editables
                 cmd.Parameters.Add(dp.SetParameter("@IdProducto", m_IdProducto))
                 cmd.Parameters.Add(dp.SetParameter("@Cantidad", m_Cantidad))
                 cmd.Parameters.Add(dp.SetParameter("@PrecioUnitario", m_PrecioUnitario))
-                cmd.Parameters.Add(dp.SetParameter("@Total", m_Total))
+                cmd.Parameters.Add(dp.SetParameter("@Total", Total))
             End Using
         End Sub
 #End Region

@@ -96,24 +96,26 @@ Namespace Editables
         ''' </summary>
         Friend Sub Update(ByVal parent As FacturaCabecera)
             Me.RaiseListChangedEvents = False
+            Try
+                'Eliminar Registros
+                For Each item As FacturaDetalle In DeletedList
+                    item.DeleteSelf()
+                Next
 
-            'Eliminar Registros
-            For Each item As FacturaDetalle In DeletedList
-                item.DeleteSelf()
-            Next
+                'Limpia la lista de objetos Eliminados
+                DeletedList.Clear()
 
-            'Limpia la lista de objetos Eliminados
-            DeletedList.Clear()
-
-            'Agregar/Actualizar Ventas Detalle
-            For Each det As FacturaDetalle In Me
-                If det.IsNew Then
-                    det.Insert(parent)
-                Else
-                    det.Update(parent)
-                End If
-            Next
-            Me.RaiseListChangedEvents = True
+                'Agregar/Actualizar Ventas Detalle
+                For Each det As FacturaDetalle In Me
+                    If det.IsNew Then
+                        det.Insert(parent)
+                    Else
+                        det.Update(parent)
+                    End If
+                Next
+            Finally
+                Me.RaiseListChangedEvents = True
+            End Try
         End Sub
 #End Region
 

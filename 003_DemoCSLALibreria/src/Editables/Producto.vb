@@ -37,7 +37,7 @@ Namespace Editables
                 Return m_Codigo
             End Get
             Set(ByVal value As Integer)
-                CanReadProperty("Codigo", True)
+                CanWriteProperty("Codigo", True)
                 If Not m_Codigo = value Then
                     m_Codigo = value
                     PropertyHasChanged("Codigo")
@@ -51,7 +51,7 @@ Namespace Editables
                 Return m_Descripcion
             End Get
             Set(ByVal value As String)
-                CanReadProperty("Descripcion", True)
+                CanWriteProperty("Descripcion", True)
                 If Not m_Descripcion = value Then
                     m_Descripcion = value
                     PropertyHasChanged("Descripcion")
@@ -65,7 +65,7 @@ Namespace Editables
                 Return m_PrecioUnitario
             End Get
             Set(ByVal value As Decimal)
-                CanReadProperty("PrecioUnitario", True)
+                CanWriteProperty("PrecioUnitario", True)
                 If Not m_PrecioUnitario = value Then
                     m_PrecioUnitario = value
                     PropertyHasChanged("PrecioUnitario")

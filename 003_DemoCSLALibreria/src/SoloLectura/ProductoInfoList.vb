@@ -59,7 +59,7 @@ Public Class ProductoInfoList
         Public Overrides Function Equals(ByVal obj As Object) As Boolean
             If TypeOf obj Is FiltroCriteria Then
                 Dim cri As FiltroCriteria = DirectCast(obj, FiltroCriteria)
-                Return True
+                Return cri.Campo = m_Campo AndAlso cri.Valor = m_Valor
             Else
                 Return False
             End If
