@@ -47,6 +47,7 @@ Public Class KryptonForm : Inherits Form
 
     Private Shared Sub EscribeAlCambiar(ByVal controles As Control.ControlCollection)
         For Each control As Control In controles
+            If TypeOf control Is ToolStrip Then AddHandler CType(control, ToolStrip).ItemClicked, AddressOf TomaNumero
             For Each enlace As Binding In control.DataBindings
                 If enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnValidation Then enlace.DataSourceUpdateMode = DataSourceUpdateMode.OnPropertyChanged
                 Dim origen As BindingSource = TryCast(enlace.DataSource, BindingSource)
@@ -56,6 +57,16 @@ Public Class KryptonForm : Inherits Form
             Next
             EscribeAlCambiar(control.Controls)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' With Mono's EndEdit reading no control, a number typed in a NumericUpDown reaches its Value
+    ''' only when the box loses the focus, which a toolbar click does not take: the number is taken
+    ''' before the button acts.
+    ''' </summary>
+    Private Shared Sub TomaNumero(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+        Dim numero As NumericUpDown = TryCast(CType(sender, ToolStrip).FindForm.ActiveControl, NumericUpDown)
+        If numero IsNot Nothing Then numero.Value = numero.Value
     End Sub
 
     ''' <summary>
