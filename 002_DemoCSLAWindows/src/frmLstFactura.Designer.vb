@@ -353,7 +353,7 @@ Partial Class frmLstFactura
 		Me.InfoListDataGridView = Me.FacturaCabeceraInfoListKryptonDataGridView
 		Me.ListaCriterios.Add(CType(resources.GetObject("$this.ListaCriterios"), Csla.Tools.Criterios))
 		Me.ListaCriterios.Add(CType(resources.GetObject("$this.ListaCriterios1"), Csla.Tools.Criterios))
-		Me.Name = "frmLstFactura_"
+		Me.Name = "frmLstFactura"
 		Me.Text = "Facturas"
 		CType(Me.KryptonSplitContainer1.Panel1, System.ComponentModel.ISupportInitialize).EndInit()
 		Me.KryptonSplitContainer1.Panel1.ResumeLayout(False)
