@@ -3,18 +3,18 @@ Imports DemoCSLA.Libreria
 Public Class frmFacturaDetalle
     Inherits Csla.Tools._PlantillaMntDeGestor
 
-    Private m_FacturaDetalles As Libreria.Editables.FacturaDetalle
+    Private m_FacturaDetalle As Libreria.Editables.FacturaDetalle
     Private m_Coleccion As Libreria.Editables.FacturaDetalles
-    Public Sub New(ByVal mFacturaDetalles As Libreria.Editables.FacturaDetalle, ByVal Coleccion As Libreria.Editables.FacturaDetalles)
+    Public Sub New(ByVal mFacturaDetalle As Libreria.Editables.FacturaDetalle, ByVal Coleccion As Libreria.Editables.FacturaDetalles)
 
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
 
-        m_FacturaDetalles = mFacturaDetalles
+        m_FacturaDetalle = mFacturaDetalle
         m_Coleccion = Coleccion
 
         'Asigna objeto al BindingSource
-        FacturaDetallesBindingSource.DataSource = m_FacturaDetalles
+        FacturaDetallesBindingSource.DataSource = m_FacturaDetalle
 
     End Sub
 
@@ -35,12 +35,12 @@ Public Class frmFacturaDetalle
                     ' leaves this line unchanged and only shows a warning.
                     m_Coleccion.CompruebaDuplicados(frm.ListaResultados(frm.CampoId))
 
-                    m_FacturaDetalles.IdProducto = frm.ListaResultados(frm.CampoId)
-                    m_FacturaDetalles.Codigo = frm.ListaResultados(frm.CampoDescripcion)
-                    m_FacturaDetalles.Descripcion = frm.ListaResultados(2) 'Experimental
+                    m_FacturaDetalle.IdProducto = frm.ListaResultados(frm.CampoId)
+                    m_FacturaDetalle.Codigo = frm.ListaResultados(frm.CampoDescripcion)
+                    m_FacturaDetalle.Descripcion = frm.ListaResultados(2) 'Experimental
                     ' If this conversion throws, the product id, code and description above
                     ' already hold the new values.
-                    m_FacturaDetalles.PrecioUnitario = CDec(frm.ListaResultados(3)) 'Experimental
+                    m_FacturaDetalle.PrecioUnitario = CDec(frm.ListaResultados(3)) 'Experimental
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, frm.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
