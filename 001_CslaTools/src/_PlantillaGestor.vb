@@ -63,7 +63,7 @@ Public Class _PlantillaGestor
     Private Sub Filtro(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFiltro.KeyPress
         ' Enter clicks btnBuscar so that the same Buscar handler runs as for the toolbar button.
         ' Setting Handled stops the TextBox from also processing the Enter key.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             Me.btnBuscar.PerformClick()
             e.Handled = True
         End If

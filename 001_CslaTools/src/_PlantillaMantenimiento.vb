@@ -249,7 +249,7 @@ Partial Public Class _PlantillaMantenimiento
                     ' Only the first binding of each control is checked. A control is enabled or
                     ' disabled only when that binding's DataSource is the editable BindingSource
                     ' itself, so controls bound to the list or to another source keep their state.
-                    If CType(Ctrl.DataBindings(0), Binding).DataSource Is ObjetoBindingSourceEditable Then
+                    If Ctrl.DataBindings(0).DataSource Is ObjetoBindingSourceEditable Then
                         Ctrl.Enabled = Valor
                     End If
 
@@ -258,7 +258,7 @@ Partial Public Class _PlantillaMantenimiento
         Else
             For Each Ctrl In Controls
                 If Ctrl.DataBindings.Count > 0 Then
-                    If CType(Ctrl.DataBindings(0), Binding).DataSource Is ObjetoBindingSourceEditable Then
+                    If Ctrl.DataBindings(0).DataSource Is ObjetoBindingSourceEditable Then
                         Ctrl.Enabled = Valor
                     End If
                 End If
@@ -266,7 +266,7 @@ Partial Public Class _PlantillaMantenimiento
                 ' passed in, its controls are set but no panel inside it is visited, so deeper
                 ' panels need their own call.
                 If TypeOf Ctrl Is ComponentFactory.Krypton.Toolkit.KryptonPanel Then
-                    ManipulaControles(Valor, CType(Ctrl, ComponentFactory.Krypton.Toolkit.KryptonPanel).Controls)
+                    ManipulaControles(Valor, Ctrl.Controls)
                 End If
             Next
         End If

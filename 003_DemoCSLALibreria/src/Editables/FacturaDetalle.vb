@@ -138,7 +138,7 @@ Namespace Editables
         Public ReadOnly Property Total() As Decimal
             Get
                 Me.CanReadProperty("Total", True)
-                m_Total = CType(m_Cantidad, Decimal) * m_PrecioUnitario
+                m_Total = m_Cantidad * m_PrecioUnitario
                 Return m_Total
             End Get
         End Property

@@ -117,7 +117,7 @@ Public Class FacturaCabeceraInfo
         ' This runs one detail query per invoice, while the caller's reader is still open on the
         ' header rows.
         filtro.IdCabecera = m_IdFactura
-        m_FacturaDetalleInfoList = DemoCSLA.Libreria.SoloLectura.FacturaDetalleInfoList.GetFacturaDetalleInfoList(CType(filtro, ICriterio))
+        m_FacturaDetalleInfoList = DemoCSLA.Libreria.SoloLectura.FacturaDetalleInfoList.GetFacturaDetalleInfoList(filtro)
     End Sub
 
 #End Region
