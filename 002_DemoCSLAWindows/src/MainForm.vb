@@ -12,21 +12,18 @@ Public Class MainForm
         Dim F As frmMntClientes = My.Forms.frmMntClientes
         F.MdiParent = Me
         F.Show()
-        F = Nothing
     End Sub
 
     Private Sub ProductosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProductosToolStripMenuItem.Click, ToolProductos.Click
         Dim F As frmMntProductos = My.Forms.frmMntProductos
         F.MdiParent = Me
         F.Show()
-        F = Nothing
     End Sub
 
     Private Sub FacturasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturasToolStripMenuItem.Click, ToolFacturas.Click
         Dim F As frmLstFactura = My.Forms.frmLstFactura
         F.MdiParent = Me
         F.Show()
-        F = Nothing
     End Sub
 
     Private Sub AcercaDeCSLAToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeCSLAToolStripMenuItem.Click

@@ -69,7 +69,7 @@ Public Class ClientesInfoList
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return String.Concat(New String() {"FiltroCriteria"}).GetHashCode
+            Return "FiltroCriteria".GetHashCode
         End Function
 
         Public ReadOnly Property NombreClaseCriterio() As String Implements ICriterio.NombreClaseCriterio
@@ -101,7 +101,7 @@ Public Class ClientesInfoList
     Public Shared Function GetClientesInfoList(ByVal Criterio As ICriterio) As ClientesInfoList
         ' The DataPortal picks the DataPortal_Fetch overload by the criteria's runtime type, so
         ' only this class's FiltroCriteria has a matching fetch.
-        Return DataPortal.Fetch(Of ClientesInfoList)(CType(Criterio, ICriterio))
+        Return DataPortal.Fetch(Of ClientesInfoList)(Criterio)
     End Function
 
 #End Region

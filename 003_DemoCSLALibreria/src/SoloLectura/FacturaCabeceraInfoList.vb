@@ -66,7 +66,7 @@ Public Class FacturaCabeceraInfoList
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return String.Concat(New String() {"FiltroCriteria"}).GetHashCode
+            Return "FiltroCriteria".GetHashCode
         End Function
 
         Public ReadOnly Property NombreClaseCriterio() As String Implements ICriterio.NombreClaseCriterio
@@ -97,7 +97,7 @@ Public Class FacturaCabeceraInfoList
     Public Shared Function GetFacturaCabeceraInfoList(ByVal Criterio As ICriterio) As FacturaCabeceraInfoList
         ' The DataPortal picks DataPortal_Fetch by the criteria's runtime type, and only this
         ' class's FiltroCriteria has a matching overload.
-        Return DataPortal.Fetch(Of FacturaCabeceraInfoList)(CType(Criterio, ICriterio))
+        Return DataPortal.Fetch(Of FacturaCabeceraInfoList)(Criterio)
     End Function
 
 #End Region

@@ -80,7 +80,7 @@ Public Class FacturaDetalleInfoList
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return String.Concat(New String() {"FiltroCriteria"}).GetHashCode
+            Return "FiltroCriteria".GetHashCode
         End Function
 
         ''' <summary>
@@ -113,7 +113,7 @@ Public Class FacturaDetalleInfoList
     ''' Devuelve el listado de FacturaDetalles con los criterios de filtro usando una interfaz, que son invocadas por el DataPortal
     ''' </summary>
     Public Shared Function GetFacturaDetalleInfoList(ByVal Criterio As ICriterio) As FacturaDetalleInfoList
-        Return DataPortal.Fetch(Of FacturaDetalleInfoList)(CType(Criterio, ICriterio))
+        Return DataPortal.Fetch(Of FacturaDetalleInfoList)(Criterio)
     End Function
 
 #End Region

@@ -66,7 +66,7 @@ Public Class ProductoInfoList
         End Function
 
         Public Overrides Function GetHashCode() As Integer
-            Return String.Concat(New String() {"FiltroCriteria"}).GetHashCode
+            Return "FiltroCriteria".GetHashCode
         End Function
 
         Public ReadOnly Property NombreClaseCriterio() As String Implements ICriterio.NombreClaseCriterio
@@ -97,7 +97,7 @@ Public Class ProductoInfoList
     Public Shared Function GetProductoInfoList(ByVal Criterio As ICriterio) As ProductoInfoList
         ' The DataPortal dispatches on the criteria's runtime type, so the argument must be this
         ' class's FiltroCriteria to reach the fetch below.
-        Return DataPortal.Fetch(Of ProductoInfoList)(CType(Criterio, ICriterio))
+        Return DataPortal.Fetch(Of ProductoInfoList)(Criterio)
     End Function
 
 #End Region
